@@ -186,7 +186,8 @@ Public Class Form1
 
     ''' <summary>
     ''' The ACH root is always created. Subfolders are created only for the features enabled in
-    ''' settings, and CreateDirectory also builds missing parents, so Email creates PR too.
+    ''' settings, and CreateDirectory also builds missing parents, so Email creates PR too. Email
+    ''' also creates AP, where its AP stubs go.
     ''' </summary>
     Private Sub CreatePaths()
         Try
@@ -207,7 +208,7 @@ Public Class Form1
             If My.Settings.Email Then
                 If Not Directory.Exists(sEmail) Then Directory.CreateDirectory(sEmail)
             End If
-            If My.Settings.AP Then
+            If My.Settings.AP Or My.Settings.Email Then
                 If Not Directory.Exists(sAP) Then Directory.CreateDirectory(sAP)
             End If
             If My.Settings.PRE Then
@@ -391,6 +392,8 @@ Public Class Form1
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
+            ' The script holds the host user and password, so it is removed once ftp is done.
+            If File.Exists(String.Format("{0}\asiftps.txt", sInitPath)) Then File.Delete(String.Format("{0}\asiftps.txt", sInitPath))
             'rename Positive Pay files if CoBank
             If My.Settings.CoBank Then
                 renameFiles()
@@ -494,7 +497,7 @@ Public Class Form1
                     ' Each file gets its own lcd, so files picked from different folders can be
                     ' sent in one session.
                     .WriteLine(String.Format("lcd ""{0}""", FilePath))
-                    .WriteLine(String.Format("mput ""{0}""", i))
+                    .WriteLine(String.Format("mput ""{0}""", IO.Path.GetFileName(i)))
                 Next
                 .WriteLine("quit")
 
@@ -524,6 +527,8 @@ Public Class Form1
         Catch ex As Exception
             MsgBox(ex.ToString)
         Finally
+            ' The script holds the host user and password, so it is removed once ftp is done.
+            If File.Exists(String.Format("{0}\asiftps.txt", sInitPath)) Then File.Delete(String.Format("{0}\asiftps.txt", sInitPath))
             'rename Positive Pay files if CoBank
             If My.Settings.CoBank Then
                 renameFiles()

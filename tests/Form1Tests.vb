@@ -4,7 +4,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The jobs of ObvaVan through Form1, each test in its own USERPROFILE. A transfer ends by starting
-''' ACH\beltano.bat, which fails under Mono, and Form1 shows that error in a MsgBox: Click closes it.
+''' ACH\beltano.bat, which fails under Mono, and Form1 shows that error in a MsgBox: Click reads the
+''' script while that box is open, as the transfer removes it afterwards, and closes the box.
 ''' </summary>
 Public Class Form1Tests
     Implements IDisposable
@@ -13,6 +14,7 @@ Public Class Form1Tests
     Private ReadOnly ach As String = Path.Combine(profile, "ACH")
     Private ReadOnly settings As Global.ObvaVan.My.MySettings = Global.ObvaVan.My.MySettings.Default
     Private form As Form1
+    Private written As String()
 
     Public Sub New()
         Directory.CreateDirectory(profile)
@@ -53,6 +55,7 @@ Public Class Form1Tests
                             If pending.Count > 0 Then
                                 pending.Dequeue()(open)
                             Else
+                                If File.Exists(Path.Combine(ach, "asiftps.txt")) Then written = File.ReadAllLines(Path.Combine(ach, "asiftps.txt"))
                                 closed += 1
                                 open.Close()
                             End If
@@ -83,8 +86,10 @@ Public Class Form1Tests
                End Sub
     End Function
 
+    ''' <summary>The script the last transfer wrote, which holds the password and is gone once it ends.</summary>
     Private Function Script() As String()
-        Return File.ReadAllLines(Path.Combine(ach, "asiftps.txt"))
+        Assert.False(File.Exists(Path.Combine(ach, "asiftps.txt")))
+        Return written
     End Function
 
     ''' <summary>The script of a download from the host folder cd into the ACH subfolder lcd.</summary>
@@ -106,8 +111,8 @@ Public Class Form1Tests
         Assert.All({form.SetupToolStripMenuItem, form.ExitToolStripMenuItem, form.AboutToolStripMenuItem1}, Sub(i) Assert.NotNull(i.Image))
         Dim shown = form.Controls.OfType(Of Button)().Where(Function(b) b.Visible).Select(Function(b) b.Text)
         Assert.Equal({"Get AP Stubs", "Get AR Files", "Get Extra AR Files", "Get PR Stubs", "Get Positive Pay"}, shown.OrderBy(Function(t) t, StringComparer.Ordinal))
-        Assert.All({"PR/Email", "AR", "PositivePay"}, Sub(d) Assert.True(Directory.Exists(Path.Combine(ach, d)), d))
-        Assert.All({"GR", "MR", "AP", "Prenote"}, Sub(d) Assert.False(Directory.Exists(Path.Combine(ach, d)), d))
+        Assert.All({"PR/Email", "AP", "AR", "PositivePay"}, Sub(d) Assert.True(Directory.Exists(Path.Combine(ach, d)), d))
+        Assert.All({"GR", "MR", "Prenote"}, Sub(d) Assert.False(Directory.Exists(Path.Combine(ach, d)), d))
     End Sub
 
     <Fact>
@@ -206,7 +211,7 @@ Public Class Form1Tests
     Public Sub ExtraFilesFetchTheFilesOfThePickedDateAndCancelTransfersNothing()
         Start("Payroll")
         Click(form.ButtonPRExtra, Sub(dialog) DirectCast(dialog, DatePick).ButtonCancel.PerformClick())
-        Assert.False(File.Exists(Path.Combine(ach, "asiftps.txt")))
+        Assert.Null(written)
 
         Click(form.ButtonPRExtra, PickDate(New Date(2026, 12, 15)))
 
@@ -242,7 +247,7 @@ Public Class Form1Tests
     <InlineData("ButtonStubs", "u3achdir/emstub", "PR\Email")>
     <InlineData("ButtonAPStubs", "u2achdir/apstub", "AP")>
     Public Sub StubsFetchThePdfsThenDeleteThemOnTheHost(button As String, hostFolder As String, folder As String)
-        Start("Email", "AP")
+        Start("Email")
 
         Click(form.Controls(button))
 
@@ -265,7 +270,7 @@ Public Class Form1Tests
         Start("Payroll")
         Dim noFileBoxes = Click(form.ButtonSendAttachment, Sub(dialog) dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = "Cancel").PerformClick())
         Assert.Equal(1, noFileBoxes)
-        Assert.False(File.Exists(Path.Combine(ach, "asiftps.txt")))
+        Assert.Null(written)
 
         Dim folder = Directory.CreateDirectory(Path.Combine(profile, "attach")).FullName
         Dim first = Path.Combine(folder, "a.pdf"), second = Path.Combine(folder, "b.pdf")
@@ -275,6 +280,6 @@ Public Class Form1Tests
         Click(form.ButtonSendAttachment, PickFiles(first, second))
 
         Assert.Equal({"open localhost", "achuser", "secret", "cd ""/alderia/proddata/PRODLIB/attach""", "prompt",
-                      $"lcd ""{folder}""", $"mput ""{first}""", $"lcd ""{folder}""", $"mput ""{second}""", "quit"}, Script())
+                      $"lcd ""{folder}""", "mput ""a.pdf""", $"lcd ""{folder}""", "mput ""b.pdf""", "quit"}, Script())
     End Sub
 End Class
