@@ -455,7 +455,6 @@ Public Class Form1
     ''' </summary>
     Private Sub sendAttachment()
         Dim FilePath As String
-        Dim FileName As String
         Dim spath As String
 
         Try
